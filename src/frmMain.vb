@@ -321,6 +321,43 @@ Public Class frmMain
         Next
     End Sub
 
+    ''' <summary>
+    ''' On the htm page the selected page is applied as it is; on the background and picture pages a
+    ''' page is written for the selected movie first.
+    ''' </summary>
+    Private Sub AdvancedWizard1_Finish(ByVal sender As Object, ByVal e As System.EventArgs)
+        If AdvancedWizard1.CurrentPageIsFinishPage Then 'HtmForm
+            SetFlashDesktop(FilePath & System.IO.Path.DirectorySeparatorChar & livHTM.SelectedItems(0).Text)
+            Exit Sub
+        End If
+
+        oWriteHTM = New WriteHTM(FilePath & System.IO.Path.DirectorySeparatorChar & livSwfFile.SelectedItems(0).Text)
+        If radStretch.Checked Then
+            oWriteHTM.SetFlashWidth = "100%"
+            oWriteHTM.SetFlashHeight = "100%"
+        Else
+            oWriteHTM.SetFlashWidth = oReadSWFHeader.Width
+            oWriteHTM.SetFlashHeight = oReadSWFHeader.Height
+            GetAlign()
+        End If
+        oWriteHTM.SetFlashBgcolor = lblColor.BackColor.ToArgb().ToString("X").Substring(2)
+
+        If chkPicture.Checked Then
+            ' The page names the picture without a folder, so a copy goes beside it.
+            File.Copy(txtPicPath.Text, FilePath & System.IO.Path.DirectorySeparatorChar & System.IO.Path.GetFileName(txtPicPath.Text), True)
+            If radPicStretch.Checked Then
+                oWriteHTM.SetImageAppearance(txtPicPath.Text) = WriteHTM.Appearance.Stretch
+            ElseIf radPicTile.Checked Then
+                oWriteHTM.SetImageAppearance(txtPicPath.Text) = WriteHTM.Appearance.Tile
+            Else
+                oWriteHTM.SetImageAppearance(txtPicPath.Text) = WriteHTM.Appearance.Center
+            End If
+        End If
+
+        Dim HtmFileName As String = oWriteHTM.WriteHtm()
+        If HtmFileName <> "" Then SetFlashDesktop(HtmFileName)
+    End Sub
+
     Private Sub AdvancedWizard1_Cancel(ByVal sender As Object, ByVal e As System.EventArgs) Handles AdvancedWizard1.Cancel
         Application.Exit()
     End Sub
