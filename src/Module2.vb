@@ -134,7 +134,7 @@ Module Module2
             ("Software\Microsoft\Windows\CurrentVersion\Internet Settings", True)
             ' Each delete has its own Try, so a missing first value still lets the second be
             ' removed.
-            Try : sk.DeleteValue("yfdDays") : Catch : End Try
+            Try : sk.DeleteValue("yfdTimes") : Catch : End Try
             Try : sk.DeleteValue("yfdExpire") : Catch : End Try
             sk.Close()
         End Sub

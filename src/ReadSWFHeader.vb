@@ -52,7 +52,7 @@ Public Class ReadSWFHeader
             sr.Close()
             Return
         Else
-            Version = Int64.Parse(sr.ReadByte(), System.Globalization.NumberStyles.HexNumber)
+            Version = sr.ReadByte()
             Fsize = ""
             ' The length is little-endian, so each byte is put in front of the last. Bytes 10 27
             ' 00 00 give "00002710", which is 10000.
@@ -147,7 +147,7 @@ Public Class ReadSWFHeader
             'added this so that it moves the proper number of
             'steps through the bytes
 
-            FrameRate = Int64.Parse(sr.ReadByte(), System.Globalization.NumberStyles.HexNumber)
+            FrameRate = sr.ReadByte()
 
             sig = ""
             ' The frame count is two bytes, little-endian, joined the same way as the length.
