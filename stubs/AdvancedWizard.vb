@@ -178,17 +178,19 @@ Namespace ScbSoftware.Windows.Forms
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
             ' Docked first, so that the pages fill what is left above the buttons.
             pnlButtons.SendToBack()
-            For Each Page As WizardPage In WizardPages
-                Page.Visible = Page Is WizardPages(CurrentPage)
-            Next
+            ShowOnly(CurrentPage)
             MyBase.OnLoad(e)
+        End Sub
+
+        Private Sub ShowOnly(ByVal Index As Integer)
+            For Each Page As WizardPage In WizardPages
+                Page.Visible = Page Is WizardPages(Index)
+            Next
         End Sub
 
         Private Sub ShowPage(ByVal Index As Integer)
             CurrentPage = Index
-            For Each Page As WizardPage In WizardPages
-                Page.Visible = Page Is WizardPages(Index)
-            Next
+            ShowOnly(Index)
             FinishPage = False
             btnBack.Enabled = Index <> 0
             btnNext.Enabled = Index < WizardPages.Count - 1

@@ -70,13 +70,16 @@ Public MustInherit Class ProgramTest
     ''' Presses a button of the wizard's button row; a button that is off or hidden does nothing.
     ''' </summary>
     Protected Shared Sub Press(ByVal Main As frmMain, ByVal Text As String)
-        Dim Row As Control = Main.AdvancedWizard1.Controls.OfType(Of FlowLayoutPanel)().Single()
-        Row.Controls.OfType(Of Button)().Single(Function(b) b.Text = Text).PerformClick()
+        WizardButton(Main, Text).PerformClick()
     End Sub
 
     Protected Shared Function ButtonEnabled(ByVal Main As frmMain, ByVal Text As String) As Boolean
+        Return WizardButton(Main, Text).Enabled
+    End Function
+
+    Private Shared Function WizardButton(ByVal Main As frmMain, ByVal Text As String) As Button
         Dim Row As Control = Main.AdvancedWizard1.Controls.OfType(Of FlowLayoutPanel)().Single()
-        Return Row.Controls.OfType(Of Button)().Single(Function(b) b.Text = Text).Enabled
+        Return Row.Controls.OfType(Of Button)().Single(Function(b) b.Text = Text)
     End Function
 
     ''' <summary>
