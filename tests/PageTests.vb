@@ -12,7 +12,7 @@ Public Class PageTests
         Assert.True(Header.Valid)
         Assert.False(Header.Compressed)
         Assert.Equal("6", Header.Version)
-        Assert.Equal(New FileInfo(FilePath & Path.DirectorySeparatorChar & "test-h.swf").Length, Header.Size)
+        Assert.Equal(New FileInfo(InFolder("test-h.swf")).Length, Header.Size)
         Assert.Equal(Width, Header.Width)
         Assert.Equal(Height, Header.Height)
         Assert.Equal(30, Header.FrameRate)
@@ -26,7 +26,7 @@ Public Class PageTests
         Assert.True(Compressed.Compressed)
         Assert.Equal(Color.White.ToArgb(), Compressed.BackColor.ToArgb())
 
-        Dim Other As String = FilePath & Path.DirectorySeparatorChar & "test-x.swf"
+        Dim Other As String = InFolder("test-x.swf")
         File.WriteAllText(Other, "GIF89a and more")
         Dim NotMovie As New ReadSWFHeader(Other)
         Assert.False(NotMovie.Valid)
@@ -36,7 +36,7 @@ Public Class PageTests
     Private Shared Function Write(ByVal Page As WriteHTM) As String
         Dim Written As String = Page.WriteHtm()
         Assert.Equal(FilePath & "\test-m.htm", Written)
-        Return File.ReadAllText(FilePath & Path.DirectorySeparatorChar & "test-m.htm")
+        Return File.ReadAllText(InFolder("test-m.htm"))
     End Function
 
     <Fact()> Public Sub PageStretchesOrPlacesTheMovie()

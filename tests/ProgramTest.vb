@@ -107,6 +107,13 @@ Public MustInherit Class ProgramTest
     End Function
 
     ''' <summary>
+    ''' The full name of a file in the program's FlashDesktop folder.
+    ''' </summary>
+    Protected Shared Function InFolder(ByVal Name As String) As String
+        Return FilePath & Path.DirectorySeparatorChar & Name
+    End Function
+
+    ''' <summary>
     ''' Writes an uncompressed movie header with the given stage size, rectangle bit width, frame rate,
     ''' frame count and background colour, then a show-frame and an end tag.
     ''' </summary>
@@ -128,13 +135,13 @@ Public MustInherit Class ProgramTest
         Movie.Add(6)
         Movie.AddRange(BitConverter.GetBytes(8 + Body.Count))
         Movie.AddRange(Body)
-        Dim FullName As String = FilePath & Path.DirectorySeparatorChar & Name
+        Dim FullName As String = InFolder(Name)
         File.WriteAllBytes(FullName, Movie.ToArray())
         Return FullName
     End Function
 
     Protected Shared Function MakeCompressedSwf(ByVal Name As String) As String
-        Dim FullName As String = FilePath & Path.DirectorySeparatorChar & Name
+        Dim FullName As String = InFolder(Name)
         File.WriteAllBytes(FullName, {AscW("C"c), AscW("W"c), AscW("S"c), 6, 20, 0, 0, 0, &H78, &H9C, 3, 0})
         Return FullName
     End Function

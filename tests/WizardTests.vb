@@ -90,7 +90,7 @@ Public Class WizardTests
         Press(Main, "Next >")
         SelectMovie("test-b.swf")
         Main.btnRemove.PerformClick()
-        Assert.False(File.Exists(FilePath & Path.DirectorySeparatorChar & "test-b.swf"))
+        Assert.False(File.Exists(InFolder("test-b.swf")))
         Assert.Equal("test-c.swf", Main.livSwfFile.SelectedItems(0).Text)
         Main.btnRemove.PerformClick()
         Assert.Equal(Main.livSwfFile.Items(0).Text, Main.livSwfFile.SelectedItems(0).Text)
@@ -133,20 +133,20 @@ Public Class WizardTests
         Main.radPicTile.Checked = True
         Dim Said As String = Apply()
 
-        Dim Page As String = FilePath & Path.DirectorySeparatorChar & "test-b.htm"
+        Dim Page As String = InFolder("test-b.htm")
         Assert.Equal("Active Desktop wallpaper: " & FilePath & "\test-b.htm" & Environment.NewLine, Said)
         Dim Html As String = File.ReadAllText(Page)
         Assert.Contains("bgcolor=""#FF0000"" background=""test-pic.png""", Html)
         Assert.Contains("valign=""middle"" align=""center"">", Html)
         Assert.Contains("<embed width=""320"" height=""240""", Html)
-        Assert.True(File.Exists(FilePath & Path.DirectorySeparatorChar & "test-pic.png"))
+        Assert.True(File.Exists(InFolder("test-pic.png")))
         File.Delete(Picture)
     End Sub
 
     <Fact()> Public Sub SavedDesktopIsListedAppliedAndRemoved()
         MakeSwf("test-b.swf", 320, 240, 14, Color.Blue)
-        File.WriteAllText(FilePath & Path.DirectorySeparatorChar & "test-b.htm", "<html></html>")
-        File.WriteAllText(FilePath & Path.DirectorySeparatorChar & "test-lone.htm", "<html></html>")
+        File.WriteAllText(InFolder("test-b.htm"), "<html></html>")
+        File.WriteAllText(InFolder("test-lone.htm"), "<html></html>")
         Press(Main, "Next >")
         Press(Main, "< Back")
         Assert.True(Main.radUseDesktop.Enabled)
@@ -163,7 +163,7 @@ Public Class WizardTests
 
         Assert.Equal("Active Desktop wallpaper: " & FilePath & Path.DirectorySeparatorChar & "test-b.htm" & Environment.NewLine, Apply())
         Main.btnHtmRemove.PerformClick()
-        Assert.False(File.Exists(FilePath & Path.DirectorySeparatorChar & "test-b.htm"))
+        Assert.False(File.Exists(InFolder("test-b.htm")))
     End Sub
 
     <Fact()> Public Sub CancelQuitsTheProgram()
