@@ -116,9 +116,9 @@ Public Class frmMain
         myData(6) = "FrameCount: " & oReadSWFHeader.FrameCount
         txtFileInfo.Lines = myData
 
-        ' ToArgb puts alpha first, so an opaque colour prints as eight hex digits and dropping two
-        ' leaves RRGGBB for the Flash control. For example, Color.Red gives FFFF0000, then FF0000.
-        AxShockwaveFlash1.BGColor = oReadSWFHeader.BackColor.ToArgb().ToString("X").Substring(2)
+        ' ToArgb puts alpha first and "X8" always prints eight hex digits, so dropping two leaves
+        ' RRGGBB for the Flash control. For example, Color.Red gives FFFF0000, then FF0000.
+        AxShockwaveFlash1.BGColor = oReadSWFHeader.BackColor.ToArgb().ToString("X8").Substring(2)
 
         AxShockwaveFlash1.Stop()
         AxShockwaveFlash1.Visible = True

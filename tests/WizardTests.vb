@@ -75,6 +75,14 @@ Public Class WizardTests
         Assert.True(ButtonEnabled(Main, "Next >"))
     End Sub
 
+    <Fact()> Public Sub FileThatIsNotAMovieIsShownAsInvalid()
+        File.WriteAllText(InFolder("test-x.swf"), "GIF89a" & New String(ChrW(0), 20))
+        Press(Main, "Next >")
+        SelectMovie("test-x.swf")
+        Assert.Equal("Valid: False", Main.txtFileInfo.Lines(0))
+        Assert.True(Main.Visible)
+    End Sub
+
     <Fact()> Public Sub NewDesktopSkipsSavedPagesAndBackReturnsToMain()
         Press(Main, "Next >")
         Assert.True(Main.wpfile.Visible)
