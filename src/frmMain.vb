@@ -343,8 +343,9 @@ Public Class frmMain
         oWriteHTM.SetFlashBgcolor = lblColor.BackColor.ToArgb().ToString("X").Substring(2)
 
         If chkPicture.Checked Then
-            ' The page names the picture without a folder, so a copy goes beside it.
-            File.Copy(txtPicPath.Text, FilePath & System.IO.Path.DirectorySeparatorChar & System.IO.Path.GetFileName(txtPicPath.Text), True)
+            ' The page names the picture without a folder, so a copy goes beside it. The picture is
+            ' read whole first, so one that already is that copy stays whole.
+            File.WriteAllBytes(FilePath & System.IO.Path.DirectorySeparatorChar & System.IO.Path.GetFileName(txtPicPath.Text), File.ReadAllBytes(txtPicPath.Text))
             If radPicStretch.Checked Then
                 oWriteHTM.SetImageAppearance(txtPicPath.Text) = WriteHTM.Appearance.Stretch
             ElseIf radPicTile.Checked Then

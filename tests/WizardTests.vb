@@ -151,6 +151,20 @@ Public Class WizardTests
         File.Delete(Picture)
     End Sub
 
+    <Fact()> Public Sub ApplyKeepsAPictureAlreadyBesideThePage()
+        MakeSwf("test-b.swf", 320, 240, 14, Color.Blue)
+        Dim Picture As String = InFolder("test-pic.png")
+        Dim Bytes As Byte() = {137, 80, 78, 71, 13, 10, 26, 10, 1, 2, 3}
+        File.WriteAllBytes(Picture, Bytes)
+        ToBackgroundPage("test-b.swf", Stretch:=True)
+        Main.chkPicture.Checked = True
+        Main.txtPicPath.Text = Picture
+        Press(Main, "Next >")
+        Apply()
+        Assert.Equal(Bytes, File.ReadAllBytes(Picture))
+        Assert.Contains("src=""test-pic.png""", File.ReadAllText(InFolder("test-b.htm")))
+    End Sub
+
     <Fact()> Public Sub SavedDesktopIsListedAppliedAndRemoved()
         MakeSwf("test-b.swf", 320, 240, 14, Color.Blue)
         File.WriteAllText(InFolder("test-b.htm"), "<html></html>")
