@@ -83,7 +83,8 @@ Public MustInherit Class ProgramTest
     End Function
 
     ''' <summary>
-    ''' Runs Action; the first window that it opens modally is handed to Answer, which closes it.
+    ''' Runs Action, which waits in a message loop; the first window that it opens is handed to
+    ''' Answer, which closes it.
     ''' Returns that window, or Nothing when none opened.
     ''' </summary>
     Protected Shared Function WithModal(ByVal Action As Action, ByVal Answer As Action(Of Form)) As Form

@@ -11,17 +11,12 @@ Public Class StartTests
         StoreLaunches(0)
         ReadRegistrationAsAtStart()
         Dim DaysLeft As String = Nothing
-        Dim Ticker As New Timer With {.Interval = 50}
-        AddHandler Ticker.Tick, Sub()
-                                    Dim Trial As frmTrailTip = Application.OpenForms.OfType(Of frmTrailTip)().FirstOrDefault()
-                                    If Trial Is Nothing Then Exit Sub
-                                    Ticker.Stop()
-                                    DaysLeft = Trial.lblDayLeft.Text
-                                    Click(Trial.llExit)
-                                End Sub
-        Ticker.Start()
-        Load.Main()
-        Ticker.Dispose()
+        WithModal(AddressOf Load.Main, _
+            Sub(f)
+                Dim Trial As frmTrailTip = f
+                DaysLeft = Trial.lblDayLeft.Text
+                Click(Trial.llExit)
+            End Sub)
         Assert.False(blnRegistered)
         Assert.Equal("14 time(s) left to try", DaysLeft)
     End Sub

@@ -183,7 +183,7 @@ Public Class WizardTests
         Application.DoEvents()
         Assert.EndsWith("test-b.swf", Main.AxShockwaveFlash1.Movie)
 
-        Assert.Equal("Active Desktop wallpaper: " & FilePath & Path.DirectorySeparatorChar & "test-b.htm" & Environment.NewLine, Apply())
+        Assert.Equal("Active Desktop wallpaper: " & InFolder("test-b.htm") & Environment.NewLine, Apply())
         Main.btnHtmRemove.PerformClick()
         Assert.False(File.Exists(InFolder("test-b.htm")))
     End Sub
