@@ -9,7 +9,7 @@ Module Module2
 
     Public Sub DrawShadeColor(ByVal controlName As Control, ByVal startColor As Color, ByVal endColor As Color)
 
-        Dim myRect As New Rectangle(controlName.Location.X, controlName.Location.Y, controlName.Width, controlName.Height)
+        Dim myRect As New Rectangle(0, 0, controlName.Width, controlName.Height)
         Dim myBitMap As New System.Drawing.Bitmap(myRect.Width, myRect.Height, Imaging.PixelFormat.Format24bppRgb)
         Dim linGrBrush As New System.Drawing.Drawing2D.LinearGradientBrush( _
         myRect, startColor, endColor, 0.0!, _

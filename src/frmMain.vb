@@ -136,8 +136,13 @@ Public Class frmMain
             Dim Files As String() = OpenFileDialog1.FileNames() 'Retrieve the list of selected files.
             For Each File As String In Files
                 Dim FileName As String = System.IO.Path.GetFileName(File)
-                ' Overwrite is on, so a file of the same name in FilePath is replaced.
-                IO.File.Copy(File, FilePath & System.IO.Path.DirectorySeparatorChar & FileName, True)
+                ' A file of the same name in FilePath is replaced. The movie is read whole first, so
+                ' one picked from FilePath itself stays whole.
+                IO.File.WriteAllBytes(FilePath & System.IO.Path.DirectorySeparatorChar & FileName, IO.File.ReadAllBytes(File))
+                ' The entry of a replaced file goes, so the list names each file once.
+                For Each Listed As ListViewItem In livSwfFile.Items
+                    If String.Compare(Listed.Text, FileName, True) = 0 Then Listed.Remove() : Exit For
+                Next
                 ' With MultiSelect off, each new item takes over the selection, firing
                 ' SelectedIndexChanged and previewing it. The last added file stays selected.
                 livSwfFile.Items.Add(FileName, 0).Selected = True

@@ -75,6 +75,29 @@ Public Class WizardTests
         Assert.True(ButtonEnabled(Main, "Next >"))
     End Sub
 
+    <Fact()> Public Sub AddingAMovieFromTheFolderKeepsItWholeAndListedOnce()
+        Dim Movie As String = MakeSwf("test-b.swf", 320, 240, 14, Color.Blue)
+        Dim Bytes As Byte() = File.ReadAllBytes(Movie)
+        Press(Main, "Next >")
+        Dim FileName As ComboBox = GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main.OpenFileDialog1)
+        WithModal(Sub() Main.btnAdd.PerformClick(), _
+            Sub(f)
+                FileName.Text = Movie.Replace("\"c, Path.DirectorySeparatorChar)
+                f.AcceptButton.PerformClick()
+            End Sub)
+        Assert.Equal(Bytes, File.ReadAllBytes(Movie))
+        Assert.Equal({"test-b.swf"}, Main.livSwfFile.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).Where(Function(t) t = "test-b.swf"))
+        Assert.Equal("test-b.swf", Main.livSwfFile.SelectedItems(0).Text)
+    End Sub
+
+    <Fact()> Public Sub ShadeFillsAControlAwayFromItsParentsCorner()
+        Dim Shaded As New Panel With {.Location = New Point(60, 40), .Size = New Size(50, 30)}
+        DrawShadeColor(Shaded, Color.Red, Color.Blue)
+        Dim Shade As Bitmap = Shaded.BackgroundImage
+        Assert.True(Shade.GetPixel(0, 15).R > Shade.GetPixel(0, 15).B)
+        Assert.True(Shade.GetPixel(49, 15).B > Shade.GetPixel(49, 15).R)
+    End Sub
+
     <Fact()> Public Sub FileThatIsNotAMovieIsShownAsInvalid()
         File.WriteAllText(InFolder("test-x.swf"), "GIF89a" & New String(ChrW(0), 20))
         Press(Main, "Next >")
