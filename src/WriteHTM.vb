@@ -119,8 +119,11 @@ Public Class WriteHTM
                     oImageOption.bgImage = " background=""" & oImageOption.FileName & """"
                 ' The picture keeps its own pixel size and is centred in the cell.
                 Case Is = Appearance.Center
-                    oImageOption.width = System.Drawing.Image.FromFile(ImgFileName).Width
-                    oImageOption.height = System.Drawing.Image.FromFile(ImgFileName).Height
+                    ' Loaded once and disposed, so the picture file is not left locked.
+                    Using Picture As System.Drawing.Image = System.Drawing.Image.FromFile(ImgFileName)
+                        oImageOption.width = Picture.Width
+                        oImageOption.height = Picture.Height
+                    End Using
                     oImageOption.valign = " valign=""middle"""
                     oImageOption.align = " align=""center"""
             End Select

@@ -22,8 +22,8 @@ Public Class frmHelpAndContact
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         'bring up the helpfile
         Try
-            ' The relative name is resolved against the current working directory.
-            Process.Start("yfdHelp.chm")
+            ' The help file sits beside the program, whatever the working folder.
+            Process.Start(IO.Path.Combine(Application.StartupPath, "yfdHelp.chm"))
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -37,7 +37,8 @@ Public Class frmHelpAndContact
         'bring up supporter website
         Try
             Process.Start("http://www.flashsoft.example")
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
