@@ -30,24 +30,24 @@ Public Class frmMain
         Application.Exit()
     End Sub
 
-    Private Sub DelSelFile(ByVal ListViewName As ListView)
-        File.Delete(FilePath & System.IO.Path.DirectorySeparatorChar & ListViewName.SelectedItems(0).Text) 'Delete the File...
+    Private Sub DelSelFile(ByVal FileList As ListView)
+        File.Delete(FilePath & System.IO.Path.DirectorySeparatorChar & FileList.SelectedItems(0).Text) 'Delete the File...
         ' The index is saved before Remove because SelectedItems(0) no longer refers to this item
         ' afterwards. This needs one selected item.
-        Dim intTemp As Int16 = ListViewName.SelectedItems(0).Index 'Save current selected item index...
-        ListViewName.SelectedItems(0).Remove()
+        Dim intSelIndex As Int16 = FileList.SelectedItems(0).Index 'Save current selected item index...
+        FileList.SelectedItems(0).Remove()
 
-        If ListViewName.Items.Count <> 0 Then
+        If FileList.Items.Count <> 0 Then
             ' After removal the later items shift down, so the saved index now holds the next
             ' item. If the last item went, the index equals Count and the top item is selected
             ' instead. For example, deleting index 2 of 3 leaves Count 2.
-            If intTemp <> ListViewName.Items.Count Then
-                ListViewName.Items.Item(intTemp).Selected = True 'Make current item index is selected..
+            If intSelIndex <> FileList.Items.Count Then
+                FileList.Items.Item(intSelIndex).Selected = True 'Make current item index is selected..
             Else
-                ListViewName.TopItem.Selected = True 'Clear the selected, Reset the select to the top item.
+                FileList.TopItem.Selected = True 'Clear the selected, Reset the select to the top item.
             End If
         Else
-            LivFileSelIsNothing(ListViewName.Name)
+            LivFileSelIsNothing(FileList.Name)
         End If
     End Sub
 
@@ -168,7 +168,7 @@ Public Class frmMain
     ''' One handler serves all nine align buttons. The Flat one marks the choice and GetAlign reads
     ''' it back; btnMiddleCenter starts Flat.
     ''' </summary>
-    Private Sub btnBottomCenter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBottomCenter.Click, btnMiddleCenter.Click, btnTopCenter.Click, btnMiddleLeft.Click, btnBottomLeft.Click, btnTopRight.Click, btnMiddleRight.Click, btnBottomRight.Click, btnTopLeft.Click
+    Private Sub AlignButtons_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBottomCenter.Click, btnMiddleCenter.Click, btnTopCenter.Click, btnMiddleLeft.Click, btnBottomLeft.Click, btnTopRight.Click, btnMiddleRight.Click, btnBottomRight.Click, btnTopLeft.Click
         For Each chil As Object In grbAlign.Controls 'Reset the decoration...
             chil.FlatStyle = FlatStyle.Standard
         Next
@@ -197,7 +197,7 @@ Public Class frmMain
     ''' <summary>
     ''' With a picture the wizard goes on to the picture align page; without one it finishes here.
     ''' </summary>
-    Private Sub chkColor_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPicture.CheckedChanged
+    Private Sub chkPicture_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPicture.CheckedChanged
         grbPicture.Enabled = chkPicture.Checked
         AdvancedWizard1.NextButtonEnabled = chkPicture.Checked
         AdvancedWizard1.FinishButtonEnabled = Not chkPicture.Checked
@@ -206,9 +206,9 @@ Public Class frmMain
     Private Sub AdvancedWizard1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles AdvancedWizard1.Load
         AdvancedWizard1.FinishButtonEnabled = False
         ' One matching pair is enough to enable the option; it is never disabled here.
-        For Each SubDir As String In Directory.GetFiles(FilePath, "*.htm")
+        For Each HtmFile As String In Directory.GetFiles(FilePath, "*.htm")
             'Is there > 0 htm file have a SWF file is the same name... (in the current directory) 
-            If File.Exists(FilePath & System.IO.Path.DirectorySeparatorChar & System.IO.Path.GetFileNameWithoutExtension(SubDir) & ".swf") Then
+            If File.Exists(FilePath & System.IO.Path.DirectorySeparatorChar & System.IO.Path.GetFileNameWithoutExtension(HtmFile) & ".swf") Then
                 radUseDesktop.Enabled = True
                 Exit For
             End If
@@ -288,7 +288,7 @@ Public Class frmMain
 
             Case 4 'BackgroundForm
                 ' Sets Next and Finish from the current picture choice.
-                chkColor_CheckedChanged(sender, e)
+                chkPicture_CheckedChanged(sender, e)
                 ' Each visit resets the swatch to the movie's own background colour.
                 lblColor.BackColor = oReadSWFHeader.BackColor
 
