@@ -16,13 +16,13 @@ Public Class MyclsAssemblyInfo
 
     Readonly Property AsmName() As String
         Get
-            Return myType.Assembly.GetName.Name.ToString
+            Return myType.Assembly.GetName.Name
         End Get
     End Property
 
     Readonly Property AsmFQName() As String
         Get
-            Return myType.Assembly.GetName.FullName.ToString
+            Return myType.Assembly.GetName.FullName
         end get
     End Property
 

@@ -106,13 +106,12 @@ Public Class frmMain
 
         'Show the FileInfo...
         Dim myData(6) As String
-        myData(0) = "Valid: " & CStr(oReadSWFHeader.Valid)
-        myData(1) = "Compressed: " & CStr(oReadSWFHeader.Compressed)
+        myData(0) = "Valid: " & oReadSWFHeader.Valid
+        myData(1) = "Compressed: " & oReadSWFHeader.Compressed
         myData(2) = "Version: " & oReadSWFHeader.Version
         myData(3) = "Length(Byte): " & oReadSWFHeader.Size
         myData(4) = "Size(Pixels): " & oReadSWFHeader.Width & " * " & oReadSWFHeader.Height
-        ' CInt rounds the frame rate to a whole number.
-        myData(5) = "FrameRate: " & CInt(oReadSWFHeader.FrameRate)
+        myData(5) = "FrameRate: " & oReadSWFHeader.FrameRate
         myData(6) = "FrameCount: " & oReadSWFHeader.FrameCount
         txtFileInfo.Lines = myData
 
