@@ -1,7 +1,7 @@
 Public Class MyclsAssemblyInfo
 
     Dim myType As Type
-    Readonly Property BuyNowLink() As String
+    ReadOnly Property BuyNowLink() As String
         Get
             Return "http://secure.emetrix.com/order/product.asp?PID=101178445"
         End Get
@@ -14,25 +14,25 @@ Public Class MyclsAssemblyInfo
         myType = GetType(frmMain)
     End Sub
 
-    Readonly Property AsmName() As String
+    ReadOnly Property AsmName() As String
         Get
             Return myType.Assembly.GetName.Name
         End Get
     End Property
 
-    Readonly Property AsmFQName() As String
+    ReadOnly Property AsmFQName() As String
         Get
             Return myType.Assembly.GetName.FullName
-        end get
+        End Get
     End Property
 
-    Readonly Property CodeBase() As String
-      Get
-         Return myType.Assembly.CodeBase
-      End Get
-   End Property
+    ReadOnly Property CodeBase() As String
+        Get
+            Return myType.Assembly.CodeBase
+        End Get
+    End Property
 
-    Readonly Property Copyright() As String
+    ReadOnly Property Copyright() As String
         Get
             Dim myTypeAttributes As Object() = _
                           myType.Assembly.GetCustomAttributes( _
@@ -45,7 +45,7 @@ Public Class MyclsAssemblyInfo
         End Get
     End Property
 
-    Readonly Property Company() As String
+    ReadOnly Property Company() As String
         Get
             Dim myTypeAttributes As Object() = _
                           myType.Assembly.GetCustomAttributes( _
@@ -58,7 +58,7 @@ Public Class MyclsAssemblyInfo
         End Get
     End Property
 
-    Readonly Property Description() As String
+    ReadOnly Property Description() As String
         Get
             Dim myTypeAttributes As Object() = _
                           myType.Assembly.GetCustomAttributes( _
@@ -72,7 +72,7 @@ Public Class MyclsAssemblyInfo
         End Get
     End Property
 
-    Readonly Property Product() As String
+    ReadOnly Property Product() As String
         Get
             Dim myTypeAttributes As Object() = _
                           myType.Assembly.GetCustomAttributes( _
@@ -86,7 +86,7 @@ Public Class MyclsAssemblyInfo
         End Get
     End Property
 
-    Readonly Property Title() As String
+    ReadOnly Property Title() As String
         Get
             Dim myTypeAttributes As Object() = _
                           myType.Assembly.GetCustomAttributes( _
@@ -100,7 +100,7 @@ Public Class MyclsAssemblyInfo
         End Get
     End Property
 
-    Readonly Property Version() As String
+    ReadOnly Property Version() As String
         Get
             Return "V" & myType.Assembly.GetName.Version.Major & "." & _
                    myType.Assembly.GetName.Version.Minor & "." & _

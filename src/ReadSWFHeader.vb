@@ -88,8 +88,8 @@ Public Class ReadSWFHeader
                             RectHex = RectHex & z.ToString("X2")
                         Next
 
-                        width = Int64.Parse(RectHex.Substring(1, 4), System.Globalization.NumberStyles.HexNumber) / 40
-                        height = Int64.Parse(RectHex.Substring(6, 4), System.Globalization.NumberStyles.HexNumber) / 10
+                        Width = Int64.Parse(RectHex.Substring(1, 4), System.Globalization.NumberStyles.HexNumber) / 40
+                        Height = Int64.Parse(RectHex.Substring(6, 4), System.Globalization.NumberStyles.HexNumber) / 10
                         Exit Select
                     Case "60"
                         For x = 0 To 5
@@ -97,48 +97,48 @@ Public Class ReadSWFHeader
                             RectHex = RectHex & z.ToString("X2")
                         Next
 
-                        width = Int64.Parse(RectHex.Substring(1, 4), System.Globalization.NumberStyles.HexNumber) / 10
-                        height = Int64.Parse(RectHex.Substring(7, 4), System.Globalization.NumberStyles.HexNumber) / 10
+                        Width = Int64.Parse(RectHex.Substring(1, 4), System.Globalization.NumberStyles.HexNumber) / 10
+                        Height = Int64.Parse(RectHex.Substring(7, 4), System.Globalization.NumberStyles.HexNumber) / 10
                         Exit Select
                     Case "68"
                         For x = 0 To 6
                             z = sr.ReadByte
                             RectHex = RectHex & z.ToString("X2")
                         Next
-                        width = Int64.Parse(RectHex.Substring(2, 4), System.Globalization.NumberStyles.HexNumber) / 40
-                        height = Int64.Parse(RectHex.Substring(8, 4), System.Globalization.NumberStyles.HexNumber) / 10
+                        Width = Int64.Parse(RectHex.Substring(2, 4), System.Globalization.NumberStyles.HexNumber) / 40
+                        Height = Int64.Parse(RectHex.Substring(8, 4), System.Globalization.NumberStyles.HexNumber) / 10
                         Exit Select
                     Case "70"
                         For x = 0 To 6
                             z = sr.ReadByte
                             RectHex = RectHex & z.ToString("X2")
                         Next
-                        width = Int64.Parse(RectHex.Substring(2, 4), System.Globalization.NumberStyles.HexNumber) / 10
-                        height = Int64.Parse(RectHex.Substring(9, 4), System.Globalization.NumberStyles.HexNumber) / 10
+                        Width = Int64.Parse(RectHex.Substring(2, 4), System.Globalization.NumberStyles.HexNumber) / 10
+                        Height = Int64.Parse(RectHex.Substring(9, 4), System.Globalization.NumberStyles.HexNumber) / 10
                         Exit Select
                     Case "78"
                         For x = 0 To 7
                             z = sr.ReadByte
                             RectHex = RectHex & z.ToString("X2")
                         Next
-                        width = Int64.Parse(RectHex.Substring(3, 4), System.Globalization.NumberStyles.HexNumber) / 40
-                        height = Int64.Parse(RectHex.Substring(10, 4), System.Globalization.NumberStyles.HexNumber) / 10
+                        Width = Int64.Parse(RectHex.Substring(3, 4), System.Globalization.NumberStyles.HexNumber) / 40
+                        Height = Int64.Parse(RectHex.Substring(10, 4), System.Globalization.NumberStyles.HexNumber) / 10
                         Exit Select
                     Case "80"
                         For x = 0 To 7
                             z = sr.ReadByte
                             RectHex = RectHex & z.ToString("X2")
                         Next
-                        width = Int64.Parse(RectHex.Substring(3, 4), System.Globalization.NumberStyles.HexNumber) / 10
-                        height = Int64.Parse(RectHex.Substring(11, 4), System.Globalization.NumberStyles.HexNumber) / 10
+                        Width = Int64.Parse(RectHex.Substring(3, 4), System.Globalization.NumberStyles.HexNumber) / 10
+                        Height = Int64.Parse(RectHex.Substring(11, 4), System.Globalization.NumberStyles.HexNumber) / 10
                         Exit Select
                     Case "88"
                         For x = 0 To 8
                             z = sr.ReadByte
                             RectHex = RectHex & z.ToString("X2")
                         Next
-                        width = Int64.Parse(RectHex.Substring(2, 6), System.Globalization.NumberStyles.HexNumber) / 40
-                        height = Int64.Parse(RectHex.Substring(12, 4), System.Globalization.NumberStyles.HexNumber) / 10
+                        Width = Int64.Parse(RectHex.Substring(2, 6), System.Globalization.NumberStyles.HexNumber) / 40
+                        Height = Int64.Parse(RectHex.Substring(12, 4), System.Globalization.NumberStyles.HexNumber) / 10
                         Exit Select
                 End Select
 
