@@ -16,7 +16,7 @@ Partial Class frmHelpAndContact
     Friend WithEvents llOK As System.Windows.Forms.LinkLabel
     Friend WithEvents lblSoftInfo As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents LinkLabel3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents llHelp As System.Windows.Forms.LinkLabel
     Friend WithEvents llWebsite As System.Windows.Forms.LinkLabel
     Friend WithEvents llContact As System.Windows.Forms.LinkLabel
     Friend WithEvents llRegister As System.Windows.Forms.LinkLabel
@@ -50,7 +50,7 @@ Partial Class frmHelpAndContact
         Me.PictureBox3 = New System.Windows.Forms.PictureBox
         Me.PictureBox2 = New System.Windows.Forms.PictureBox
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
-        Me.LinkLabel3 = New System.Windows.Forms.LinkLabel
+        Me.llHelp = New System.Windows.Forms.LinkLabel
         Me.llContact = New System.Windows.Forms.LinkLabel
         Me.llWebsite = New System.Windows.Forms.LinkLabel
         Me.llRegister = New System.Windows.Forms.LinkLabel
@@ -131,7 +131,7 @@ Partial Class frmHelpAndContact
         Me.GroupBox1.Controls.Add(Me.PictureBox3)
         Me.GroupBox1.Controls.Add(Me.PictureBox2)
         Me.GroupBox1.Controls.Add(Me.PictureBox1)
-        Me.GroupBox1.Controls.Add(Me.LinkLabel3)
+        Me.GroupBox1.Controls.Add(Me.llHelp)
         Me.GroupBox1.Controls.Add(Me.llContact)
         Me.GroupBox1.Controls.Add(Me.llWebsite)
         Me.GroupBox1.Controls.Add(Me.llRegister)
@@ -182,20 +182,20 @@ Partial Class frmHelpAndContact
         Me.PictureBox1.TabIndex = 4
         Me.PictureBox1.TabStop = False
         '
-        'LinkLabel3
+        'llHelp
         '
-        Me.LinkLabel3.AutoSize = True
-        Me.LinkLabel3.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.LinkLabel3.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Pixel, CType(0, Byte))
-        Me.LinkLabel3.ImageAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.LinkLabel3.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.LinkLabel3.LinkColor = System.Drawing.SystemColors.Desktop
-        Me.LinkLabel3.Location = New System.Drawing.Point(50, 25)
-        Me.LinkLabel3.Name = "LinkLabel3"
-        Me.LinkLabel3.Size = New System.Drawing.Size(87, 17)
-        Me.LinkLabel3.TabIndex = 3
-        Me.LinkLabel3.TabStop = True
-        Me.LinkLabel3.Text = "Software Help"
+        Me.llHelp.AutoSize = True
+        Me.llHelp.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.llHelp.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Pixel, CType(0, Byte))
+        Me.llHelp.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.llHelp.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.llHelp.LinkColor = System.Drawing.SystemColors.Desktop
+        Me.llHelp.Location = New System.Drawing.Point(50, 25)
+        Me.llHelp.Name = "llHelp"
+        Me.llHelp.Size = New System.Drawing.Size(87, 17)
+        Me.llHelp.TabIndex = 3
+        Me.llHelp.TabStop = True
+        Me.llHelp.Text = "Software Help"
         '
         'llContact
         '
