@@ -1,8 +1,8 @@
 Imports Microsoft.Win32
 
 ''' <summary>
-''' Jobs 1 to 3: the start, the trial window and the register window, and the trial and registration
-''' rules beneath them.
+''' The start, the trial window and the register window, and the trial and registration rules
+''' beneath them.
 ''' </summary>
 Public Class StartTests
     Inherits ProgramTest

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 4 to 11: the main wizard as the program shows it, and the help and contact window.
+''' The main wizard as the program shows it, and the help and contact window.
 ''' </summary>
 Public Class WizardTests
     Inherits ProgramTest
