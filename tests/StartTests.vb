@@ -10,15 +10,15 @@ Public Class StartTests
     <Fact()> Public Sub StartWithoutValidCodeOpensTrialWindowThatExitQuits()
         StoreLaunches(0)
         ReadRegistrationAsAtStart()
-        Dim DaysLeft As String = Nothing
+        Dim TimesLeft As String = Nothing
         WithModal(AddressOf Load.Main, _
             Sub(f)
                 Dim Trial As frmTrailTip = f
-                DaysLeft = Trial.lblDayLeft.Text
+                TimesLeft = Trial.lblDayLeft.Text
                 Click(Trial.llExit)
             End Sub)
         Assert.False(blnRegistered)
-        Assert.Equal("14 time(s) left to try", DaysLeft)
+        Assert.Equal("14 time(s) left to try", TimesLeft)
     End Sub
 
     <Fact()> Public Sub RegisteredStartDeletesTrialValues()
